@@ -37,7 +37,7 @@ Public Class main
         Try
             Dim exe As String
             Dim args As String
-            exe = """" + ExePath + """"
+            exe = ExePath
 
             Dim shapehex As String = ""
             ' Hex gives no leading zero, so values below 16 are padded to two digits: 10 becomes
