@@ -52,7 +52,7 @@ Public Class main
             args = """" + My.Application.Info.DirectoryPath + "\" + ShapePath + "\shape_" + shapehex + ".bin"""
             Process.Start(exe, args)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
