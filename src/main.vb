@@ -35,9 +35,7 @@ Public Class main
 
     Private Sub bt_accept_Click(sender As Object, e As EventArgs) Handles bt_accept.Click
         Try
-            Dim exe As String
             Dim args As String
-            exe = ExePath
 
             Dim shapehex As String = ""
             ' Hex gives no leading zero, so values below 16 are padded to two digits: 10 becomes
@@ -50,7 +48,7 @@ Public Class main
             ' The folder is joined to the program's own folder, and the whole path is quoted so
             ' spaces stay in one argument.
             args = """" + My.Application.Info.DirectoryPath + "\" + ShapePath + "\shape_" + shapehex + ".bin"""
-            Process.Start(exe, args)
+            Process.Start(ExePath, args)
         Catch ex As Exception
             MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
